@@ -50,13 +50,10 @@ Public Class RequestClient
 
     Private Shared Function FDInterest(ByVal interestMethod As Integer, ByVal amount As Double, ByVal period As Integer, ByVal periodUnitId As Integer, ByVal rate As Double, ByVal paymentFrequency As Integer, ByVal compoundingFrequency As Integer) As Double
         Dim years As Double = TermYears(period, periodUnitId)
-        Dim n As Integer
         Select Case interestMethod
-            Case 273, 274
-                n = TimesAYear(compoundingFrequency)
-                Return amount * (1 + rate / (100 * n)) ^ (n * years) - amount
-            Case 277
-                n = TimesAYear(paymentFrequency)
+            Case 273, 274, 277
+                ' 277 compounds at the payment frequency, 273 and 274 at the compounding frequency.
+                Dim n As Integer = TimesAYear(If(interestMethod = 277, paymentFrequency, compoundingFrequency))
                 Return amount * (1 + rate / (100 * n)) ^ (n * years) - amount
             Case 276
                 Dim r As Double = rate / 1200
