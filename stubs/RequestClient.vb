@@ -9,7 +9,7 @@ Public Class RequestClient
             Dim interest As Double = FDInterest(interestMethod, amount, period, periodUnitId, rate, paymentFrequency, compoundingFrequency)
             Return Summary(interest, FDMaturity(interestMethod, amount, interest))
         End If
-        Return ByScheme(period, periodUnitId, rate,
+        Return ByScheme(TermMonths(period, periodUnitId), rate,
             Function(schemeRate) FDInterest(interestMethod, amount, period, periodUnitId, schemeRate, paymentFrequency, compoundingFrequency),
             Function(interest) FDMaturity(interestMethod, amount, interest))
     End Function
@@ -19,7 +19,7 @@ Public Class RequestClient
         If Not showByScheme Then
             Return Summary(RDMaturity(installment, months, rate))
         End If
-        Return ByScheme(period, periodUnitId, extraRate,
+        Return ByScheme(months, extraRate,
             Function(schemeRate) RDMaturity(installment, months, schemeRate) - months * installment,
             Function(interest) months * installment + interest)
     End Function
@@ -90,8 +90,7 @@ Public Class RequestClient
     End Function
 
     ' One heading row and three figures for each scheme whose terms hold the entered term.
-    Private Shared Function ByScheme(ByVal period As Integer, ByVal periodUnitId As Integer, ByVal addedRate As Double, ByVal interestAt As Func(Of Double, Double), ByVal maturityOf As Func(Of Double, Double)) As DataSet
-        Dim months As Integer = TermMonths(period, periodUnitId)
+    Private Shared Function ByScheme(ByVal months As Integer, ByVal addedRate As Double, ByVal interestAt As Func(Of Double, Double), ByVal maturityOf As Func(Of Double, Double)) As DataSet
         Dim table As New DataTable()
         table.Columns.Add("Name", GetType(String))
         table.Columns.Add("Value", GetType(String))
