@@ -198,7 +198,7 @@ Public Class fd_rd_recknor_IBL
 
     Private Function ValidateLoanDetails() As Boolean
         Dim valid As Boolean = True
-        If (uxFdPeriod.Text = ".") Then
+        If (CDbl(uxFdAmount.Text) <= 0) Then
             MessageBox.Show(" Loan Amount should be greater than 0.0")
             valid = False
             Return valid
