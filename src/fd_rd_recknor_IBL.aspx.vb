@@ -62,6 +62,7 @@ Public Class fd_rd_recknor_IBL
         ' is sent from uxFinish_Click.
         If uxFdShowMaturityByScheme.Checked = True Then
             uxInterestCalculationMethod.SelectedIndex = 0
+            uxInterestCalculationMethod_SelectedIndexChanged(sender, e)
             uxInterestCalculationMethod.Enabled = False
             uxFdInterestRateLiteral.Text = "Extra Interest Rate:"
 
@@ -328,6 +329,7 @@ Public Class fd_rd_recknor_IBL
 
 
     Protected Sub uxCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles uxCancel.Click
+        uxFdPeriodUnit.Enabled = True
         clear()
     End Sub
 End Class
