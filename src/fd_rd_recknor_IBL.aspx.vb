@@ -113,21 +113,21 @@ Public Class fd_rd_recknor_IBL
                 showbySche = False
 
             End If
-            Dim quatomethod As Integer = 0
+            Dim compoundingFrequency As Integer = 0
             Dim freq As Integer = 0
             ' Index 0 is the placeholder entry, so both frequency values stay 0. For methods 273
-            ' and 274 the frequency is sent as quatomethod. For 275 to 277 it is sent as freq.
-            ' Only one of the two is ever non-zero.
+            ' and 274 the frequency is sent as compoundingFrequency. For 275 to 277 it is sent as
+            ' freq. Only one of the two is ever non-zero.
             If uxInterestCalculationMethod.SelectedIndex <> 0 Then
                 If CDbl(uxInterestCalculationMethod.SelectedValue) = 273 Or CDbl(uxInterestCalculationMethod.SelectedValue) = 274 Then
                     ' SelectedValue is text and is converted to Integer on assignment. The
                     ' dropdown's values must therefore be whole numbers.
-                    quatomethod = uxFrequency.SelectedValue
+                    compoundingFrequency = uxFrequency.SelectedValue
                 ElseIf CDbl(uxInterestCalculationMethod.SelectedValue) = 275 Or CDbl(uxInterestCalculationMethod.SelectedValue) = 276 _
                     Or CDbl(uxInterestCalculationMethod.SelectedValue) = 277 Then
                     freq = uxFrequency.SelectedValue
                 Else
-                    quatomethod = 0
+                    compoundingFrequency = 0
                     freq = 0
                 End If
 
@@ -138,7 +138,7 @@ Public Class fd_rd_recknor_IBL
                 Using serviceclient As New MelleLio.WsHelpDesk.Proxy.RequestClient
                     ' The literal 0 and the argument order are fixed by the service signature.
                     ' showbySche picks between a one-row summary and a per-scheme table.
-                    Dim Fdtable As DataSet = serviceclient.GetFDRecknor(AC_InterestMethod, Loanamt, fDate, period, periodunitid, InterestRate, 0, showbySche, freq, quatomethod)
+                    Dim Fdtable As DataSet = serviceclient.GetFDRecknor(AC_InterestMethod, Loanamt, fDate, period, periodunitid, InterestRate, 0, showbySche, freq, compoundingFrequency)
                     If uxFdShowMaturityByScheme.Checked = False Then
                         ' An empty result in summary mode shows nothing at all. Only the scheme
                         ' table path reports no rows.
