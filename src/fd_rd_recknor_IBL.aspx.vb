@@ -169,8 +169,7 @@ Public Class fd_rd_recknor_IBL
                     If uxFdShowMaturityByScheme.Checked = False Then
                         If RDtable.Tables(0).Rows.Count() > 0 Then
                             uxPanelRD.Visible = True
-                            Dim fdate1 As Date = CDate(uxFdFromDate.Text)
-                            Dim totate As Date = fdate1.AddDays(uxFdPeriod.Text)
+                            Dim toDate As Date = fDate.AddDays(uxFdPeriod.Text)
 
                             ' Only column 0 is read for this path, shown as the maturity amount.
                             uxMaturityAmountlbl2.Text = Convert.ToDouble(RDtable.Tables(0).Rows(0).Item(0).ToString).ToString("#0.00")
