@@ -80,7 +80,7 @@ Public Class fd_rd_recknor_IBL
         uxFD.Visible = False
         uxPanelRD.Visible = False
         uxPanel1.Visible = False
-        Dim Loanamt, MatAmount As Decimal
+        Dim Loanamt As Decimal
         Dim fDate As Date
         Dim AC_InterestMethod As Integer
         Dim period As Integer
@@ -96,7 +96,6 @@ Public Class fd_rd_recknor_IBL
             fDate = CDate(uxFdFromDate.Text)
             period = CInt(uxFdPeriod.Text)
             periodunitid = CInt(uxFdPeriodUnit.SelectedValue)
-            InterestRate = CDec(uxFdInterestRate.Text)
             InterestRate = CDec(uxFdInterestRate.Text)
             ' Clears any earlier message before validation or the service call can show a new one.
             MessageBox.DisplayNone()
@@ -292,7 +291,6 @@ Public Class fd_rd_recknor_IBL
         uxFdAmount.Text = ""
         uxFdPeriod.Text = ""
         uxFdShowMaturityByScheme.Checked = False
-        uxFdInterestRate.Text = ""
         uxFdInterestRate.Text = ""
     End Sub
     Protected Sub uxAccountTypeCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles uxAccountTypeCode.SelectedIndexChanged
